@@ -268,6 +268,7 @@ Partial Class FrmDotInfo
         'cboState
         '
         Me.cboState.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.cboState.Enabled = False
         Me.cboState.Location = New System.Drawing.Point(65, 44)
         Me.cboState.Name = "cboState"
         Me.cboState.Size = New System.Drawing.Size(156, 22)
