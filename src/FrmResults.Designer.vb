@@ -32,6 +32,7 @@ Partial Class FrmResults
         Me.lblLocation = New Telerik.WinControls.UI.RadLabel()
         Me.txtName = New System.Windows.Forms.TextBox()
         Me.btnGetReport = New Telerik.WinControls.UI.RadButton()
+        Me.btnShowDetails = New Telerik.WinControls.UI.RadButton()
         Me.imgClose = New System.Windows.Forms.PictureBox()
         Me.lblStatus = New Telerik.WinControls.UI.RadLabel()
         CType(Me.lblDocket, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -39,6 +40,7 @@ Partial Class FrmResults
         CType(Me.lblDBA, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblLocation, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnGetReport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.btnShowDetails, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.imgClose, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblStatus, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -153,6 +155,31 @@ Partial Class FrmResults
         CType(Me.btnGetReport.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Custom
         CType(Me.btnGetReport.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
         '
+        'btnShowDetails
+        '
+        Me.btnShowDetails.BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.btnShowDetails.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.btnShowDetails.CausesValidation = False
+        Me.btnShowDetails.DisplayStyle = Telerik.WinControls.DisplayStyle.Image
+        Me.btnShowDetails.Image = My.Resources.Resources.ShowDetails
+        Me.btnShowDetails.Location = New System.Drawing.Point(256, 153)
+        Me.btnShowDetails.Name = "btnShowDetails"
+        Me.btnShowDetails.Size = New System.Drawing.Size(98, 31)
+        Me.btnShowDetails.TabIndex = 13
+        CType(Me.btnShowDetails.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).Image = My.Resources.Resources.ShowDetails
+        CType(Me.btnShowDetails.GetChildAt(0), Telerik.WinControls.UI.RadButtonElement).DisplayStyle = Telerik.WinControls.DisplayStyle.Image
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(0), Telerik.WinControls.Primitives.FillPrimitive).BackColor2 = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(0), Telerik.WinControls.Primitives.FillPrimitive).BackColor3 = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(0), Telerik.WinControls.Primitives.FillPrimitive).BackColor4 = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(0), Telerik.WinControls.Primitives.FillPrimitive).BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(1).GetChildAt(0), Telerik.WinControls.Primitives.ImagePrimitive).TransparentColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).LeftColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).TopColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).RightColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).BottomColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Custom
+        CType(Me.btnShowDetails.GetChildAt(0).GetChildAt(2), Telerik.WinControls.Primitives.BorderPrimitive).ForeColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(0, Byte), Integer))
+        '
         'imgClose
         '
         Me.imgClose.BackgroundImage = My.Resources.Resources.Close
@@ -182,6 +209,7 @@ Partial Class FrmResults
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.txtName)
         Me.Controls.Add(Me.btnGetReport)
+        Me.Controls.Add(Me.btnShowDetails)
         Me.Controls.Add(Me.imgClose)
         Me.Controls.Add(Me.lblLocation)
         Me.Controls.Add(Me.lblDBA)
@@ -199,6 +227,7 @@ Partial Class FrmResults
         CType(Me.lblDBA, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblLocation, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnGetReport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.btnShowDetails, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgClose, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblStatus, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
@@ -215,6 +244,7 @@ Partial Class FrmResults
     Friend WithEvents lblLocation As Telerik.WinControls.UI.RadLabel
     Friend WithEvents imgClose As System.Windows.Forms.PictureBox
     Friend WithEvents btnGetReport As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnShowDetails As Telerik.WinControls.UI.RadButton
     Friend WithEvents txtName As System.Windows.Forms.TextBox
     Friend WithEvents lblStatus As Telerik.WinControls.UI.RadLabel
 End Class

@@ -34,6 +34,10 @@ Public Class FrmResults
 
     End Sub
 
+    Private Sub btnShowDetails_Click(sender As Object, e As EventArgs) Handles btnShowDetails.Click
+        LoadDetails(Me._Entry)
+    End Sub
+
     Private Sub imgClose_Click(sender As Object, e As EventArgs) Handles imgClose.Click
         Me.Close()
     End Sub

@@ -118,7 +118,7 @@ Public Class InternetPageIO
                 RaiseEvent Waiting(Me, args)
                 ' Waiting fires on every pass, and the loop ends once the deadline is reached or
                 ' passed.
-                If args.SecsToWait <= 0 Then Exit While
+                If Now >= _WaitForTime Then Exit While
                 If _AbortFlag Then
                     _Busy = False
                     RaiseEvent Cancelled(Me, New InternetPageIOEventArgs("Cancelled", Now(), True))

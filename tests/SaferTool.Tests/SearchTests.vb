@@ -3,7 +3,7 @@ Public Class SearchTests
     Private Shared ReadOnly LoneStar As New Entry With {.DOTNr = "3100001", .Prefix = "MC", .DocketNr = "910001", .LegalName = "LONE STAR FREIGHT LLC", .DBA = "LSF EXPRESS", .City = "AUSTIN", .State = "TX", .rptNr = "700101"}
     Private Shared ReadOnly LoneStarLines As New Entry With {.DOTNr = "3100002", .Prefix = "MC", .DocketNr = "910002", .LegalName = "LONE STAR FREIGHT LINES INC", .City = "HOUSTON", .State = "TX", .rptNr = "700102"}
 
-    Private Shared Function SearchWindow() As FrmDotInfo
+    Friend Shared Function SearchWindow() As FrmDotInfo
         UseLiSite()
         SearchWindow = New FrmDotInfo()
         SearchWindow.Show()
