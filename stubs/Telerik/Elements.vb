@@ -7,16 +7,13 @@ Imports System.Windows.Forms
 
 Namespace Telerik.WinControls
     Public Enum DisplayStyle
-        None
         Text
         Image
-        ImageAndText
     End Enum
 
     Public Enum ElementVisibility
         Visible
         Hidden
-        Collapsed
     End Enum
 
     Public Class RadElement
@@ -43,7 +40,6 @@ Namespace Telerik.WinControls.Enumerations
     Public Enum ToggleState
         Off
         [On]
-        Indeterminate
     End Enum
 End Namespace
 
