@@ -43,6 +43,7 @@ Module AppMain
             If Not stream Is Nothing Then
                 Dim rawAssembly As Byte() = New Byte(CInt(stream.Length)) {}
                 stream.Read(rawAssembly, 0, CInt(stream.Length))                'Read in bytes from assembly.
+                stream.Close()
                 Return System.Reflection.Assembly.Load(rawAssembly)             'Convert bytes to assembly and return.
             Else
                 Return Nothing
@@ -114,10 +115,11 @@ Module AppMain
         Next
     End Sub
     Function GetNodeList(Nodes As HtmlNodeCollection, Optional TextNodesOnly As Boolean = False) As List(Of HtmlNode)
-        'Returns a sequential list of all nodes in the collection
+        'Returns a sequential list of all nodes in the collection, or only its text nodes
         Dim NodeList As New List(Of HtmlNode)
         _NodeLevel = 0
         BuildNodeList(Nodes, NodeList)
+        If TextNodesOnly Then NodeList.RemoveAll(Function(Node As HtmlNode) Not TypeOf Node Is HtmlText)
         Return NodeList
     End Function
     ''' <summary>
@@ -129,8 +131,8 @@ Module AppMain
             If TypeOf Node Is HtmlElement Then
                 _NodeLevel += 1
                 BuildNodeList(CType(Node, HtmlElement).Nodes, NodeList)
+                _NodeLevel -= 1
             End If
-            _NodeLevel -= 1
         Next
     End Sub
     ''' <summary>

@@ -220,10 +220,10 @@ Public Class FrmDotInfo
             If cboState.Text <> "" Then
                 If radioLegalName.IsChecked Then
                     'Name, State, MC
-                    PostString = String.Format(_PostData, "", "MC", "", txtName.Text, "", cboState.SelectedValue)
+                    PostString = String.Format(_PostData, "", "MC", "", Net.WebUtility.UrlEncode(txtName.Text), "", cboState.SelectedValue)
                 Else
                     'DBA, State, MC
-                    PostString = String.Format(_PostData, "", "MC", "", "", txtName.Text, cboState.SelectedValue)
+                    PostString = String.Format(_PostData, "", "MC", "", "", Net.WebUtility.UrlEncode(txtName.Text), cboState.SelectedValue)
                 End If
             Else
                 ErrorProvider1.SetError((cboState), "State is required for Name search")
@@ -231,13 +231,13 @@ Public Class FrmDotInfo
             End If
         End If
         If PostString = "" AndAlso txtDotNr.Text <> "" Then
-            ' The state is still passed for DOT and MC searches. When nothing is selected,
-            ' SelectedValue is Nothing and String.Format renders it empty, e.g. DOT 12345 gives
+            ' The state list is disabled here, as no name is typed, so a selection it kept from an
+            ' earlier name is not passed, e.g. DOT 12345 gives
             ' "n_dotno=12345&s_prefix=MC&n_docketno=&s_legalname=&s_dbaname=&s_state=&pv_vpath=LIVIEW".
-            PostString = String.Format(_PostData, txtDotNr.Text, "MC", "", "", "", cboState.SelectedValue)
+            PostString = String.Format(_PostData, txtDotNr.Text, "MC", "", "", "", If(cboState.Enabled, cboState.SelectedValue, ""))
         End If
         If PostString = "" AndAlso txtMcNr.Text <> "" Then
-            PostString = String.Format(_PostData, "", "MC", txtMcNr.Text, "", "", cboState.SelectedValue)
+            PostString = String.Format(_PostData, "", "MC", txtMcNr.Text, "", "", If(cboState.Enabled, cboState.SelectedValue, ""))
         End If
 
         If PostString = "" Then
@@ -291,11 +291,13 @@ Public Class FrmDotInfo
             'Select 1 or do something with the multiple entries found
             Dim SelectEntryForm As New FrmSelectEntry(_Entries)
             SelectEntryForm.ShowDialog(Me)
+            SelectEntryForm.Dispose()
 
         Else
             'display the Result
             Dim tmpResultsForm As New FrmResults(_Entries(0))
             tmpResultsForm.ShowDialog(Me)
+            tmpResultsForm.Dispose()
         End If
 
     End Sub

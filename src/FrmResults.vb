@@ -51,12 +51,14 @@ Public Class FrmResults
         Dim uri = New Uri(_rptPage)
         ' The report is looked up by rptNr, not by the DOT number.
         Dim strPost As String = String.Format(_rptPostData, Me._Entry.rptNr)
-        Dim page As String = AppMain.InternetPageIO.GetPostedPage(uri, strPost, Nothing, True)
+        ' The PDF is binary: Latin-1 reads each byte as one character and writes it back unchanged.
+        Dim Latin1 As System.Text.Encoding = System.Text.Encoding.GetEncoding("iso-8859-1")
+        Dim page As String = AppMain.InternetPageIO.GetPostedPage(uri, strPost, Nothing, True, Latin1)
 
         Dim FilePath As String = My.Computer.FileSystem.SpecialDirectories.Temp
         ' A new GUID name per click means earlier downloads are never overwritten.
         Dim FinalFileName As String = String.Format("{0}\{1}.pdf", FilePath, System.Guid.NewGuid().ToString())
-        My.Computer.FileSystem.WriteAllText(FinalFileName, page.ToString(), False)
+        My.Computer.FileSystem.WriteAllText(FinalFileName, page.ToString(), False, Latin1)
 
         Try
             ' Opens the file with whatever application Windows has associated with .pdf; if that

@@ -19,6 +19,7 @@ Public Class FrmSelectEntry
         If Me.lstEntries.SelectedIndices.Count = 0 Then Exit Sub
         Dim tmpResultsForm As New FrmResults(Me._Entries(Me.lstEntries.SelectedIndices(0)))
         tmpResultsForm.ShowDialog(Me)
+        tmpResultsForm.Dispose()
     End Sub
 
     Private Sub lstEntries_DoubleClick(sender As Object, e As EventArgs) Handles lstEntries.DoubleClick

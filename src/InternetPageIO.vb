@@ -167,6 +167,7 @@ Public Class InternetPageIO
                 End If
             Else
                 Dim str As String = "?"
+                Dim objResponse As Net.HttpWebResponse = Nothing
                 Try
                     Application.DoEvents()
                     Dim objRequest As System.Net.WebRequest = System.Net.WebRequest.Create(URI.OriginalString)
@@ -174,7 +175,7 @@ Public Class InternetPageIO
                     objRequest.Timeout = 40000
 
                     RaiseEvent IO(Me, New InternetPageIOEventArgs("Reading from Server", Now, False))
-                    Dim objResponse As Net.HttpWebResponse = objRequest.GetResponse
+                    objResponse = objRequest.GetResponse
 
                     ResetWaitTime()
 
@@ -194,6 +195,9 @@ Public Class InternetPageIO
                 Catch ex As Exception
                     RaiseEvent Completed(Me, New InternetPageIOEventArgs("Exception", Now, False))
                     Return String.Format(errCantAccessWebPage, ex.Message)
+                Finally
+                    ' Also releases the connection when the status is not OK or the read fails.
+                    If objResponse IsNot Nothing Then objResponse.Close()
                 End Try
                 RaiseEvent Completed(Me, New InternetPageIOEventArgs("", Now, False))
                 ' Only successful fetches are recorded, so a later replay skips the calls that
@@ -209,9 +213,11 @@ Public Class InternetPageIO
 
     Public Function GetPostedPage(URI As Uri, PostData As String,
                                   Optional LoadingObject As Object = Nothing,
-                                  Optional ignoreWait As Boolean = False) As String
+                                  Optional ignoreWait As Boolean = False,
+                                  Optional ResponseEncoding As Text.Encoding = Nothing) As String
         Dim sb As New System.Text.StringBuilder("")
         Dim req As Net.HttpWebRequest = Nothing
+        Dim resp As Net.WebResponse = Nothing
         _CurrentObjectLoading = LoadingObject
         RaiseEvent Starting(Me, New WaitingEventArgs(_CurrentObjectLoading, "", False))
         If Wait(ignoreWait) Then
@@ -239,11 +245,11 @@ Public Class InternetPageIO
             Try
                 Application.DoEvents()
                 req.Timeout = 20000
-                Dim resp As Net.WebResponse = req.GetResponse
+                resp = req.GetResponse
                 ResetWaitTime()
 
                 Dim stream As System.IO.Stream = resp.GetResponseStream()
-                Dim oEncoding As Text.Encoding = Text.Encoding.GetEncoding("utf-8")
+                Dim oEncoding As Text.Encoding = If(ResponseEncoding, Text.Encoding.GetEncoding("utf-8"))
                 Dim sr As New System.IO.StreamReader(stream, oEncoding)
 
                 ' Buffer(256) holds 257 chars, but reads are capped at 256.
@@ -263,6 +269,9 @@ Public Class InternetPageIO
             Catch ex As Exception
                 Application.DoEvents()
                 Return String.Format("{0}->{1}", errUnknownInternetError, ex.Message)
+            Finally
+                ' Also releases the connection when the read fails.
+                If resp IsNot Nothing Then resp.Close()
             End Try
             RaiseEvent Completed(Me, New InternetPageIOEventArgs("", Now, False))
             Return sb.ToString

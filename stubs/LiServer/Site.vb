@@ -72,7 +72,9 @@ Public Module Site
                 Dim carrier = FindByReport(fields("p_apcant"))
                 If carrier IsNot Nothing Then body = ReportPdf(carrier) : contentType = "application/pdf"
         End Select
-        Dim bytes As Byte() = Encoding.UTF8.GetBytes(If(body, "Not Found"))
+        ' A PDF is binary: each of its characters is written as one byte.
+        Dim charset As Encoding = If(contentType = "application/pdf", Encoding.GetEncoding("iso-8859-1"), Encoding.UTF8)
+        Dim bytes As Byte() = charset.GetBytes(If(body, "Not Found"))
         With context.Response
             .StatusCode = If(body Is Nothing, 404, 200)
             .ContentType = contentType
@@ -156,7 +158,7 @@ Public Module Site
         Return page.Append("</table>" & vbLf & "</body></html>").ToString()
     End Function
 
-    ''' <summary>A one-page PDF of the carrier's record, ASCII text only.</summary>
+    ''' <summary>A one-page PDF of the carrier's record: ASCII text after the usual binary comment line.</summary>
     Private Function ReportPdf(c As Dictionary(Of String, String)) As String
         Dim rows As String(,) = Facts(c)
         Dim text As New StringBuilder("BT /F1 12 Tf 50 740 Td 18 TL (Licensing and Insurance - Carrier Details) Tj")
@@ -170,7 +172,7 @@ Public Module Site
             "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Resources << /Font << /F1 4 0 R >> >> /Contents 5 0 R >>",
             "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>",
             String.Format("<< /Length {0} >>" & vbLf & "stream" & vbLf & "{1}" & vbLf & "endstream", text.Length, text)}
-        Dim pdf As New StringBuilder("%PDF-1.4" & vbLf)
+        Dim pdf As New StringBuilder("%PDF-1.4" & vbLf & "%" & ChrW(&HE2) & ChrW(&HE3) & ChrW(&HCF) & ChrW(&HD3) & vbLf)
         Dim offsets As New List(Of Integer)
         For i As Integer = 0 To objects.Length - 1
             offsets.Add(pdf.Length)

@@ -21,9 +21,9 @@ Public Class CarrierWindowTests
     <Fact>
     Sub GetReportWritesTheCarriersPdf()
         Dim clicked = ClickOnCarrier("3100003", Function(results) results.btnGetReport, Path.GetTempPath(), "*.pdf")
-        Dim report As String = File.ReadAllText(clicked.Files.Single())
+        Dim report As String = Text.Encoding.GetEncoding("iso-8859-1").GetString(File.ReadAllBytes(clicked.Files.Single()))
         File.Delete(clicked.Files.Single())
-        Assert.StartsWith("%PDF", report)
+        Assert.StartsWith("%PDF-1.4" & vbLf & "%âãÏÓ" & vbLf, report)
         Assert.Contains("USDOT Number: 3100003", report)
         Assert.Contains("Legal Name: PRAIRIE HAUL CO", report)
         Assert.Equal("Unable to open PDF file", clicked.Boxes.Single().Text)

@@ -19,6 +19,10 @@ Public Class SearchTests
             form.txtName.Text = "prairie haul"
             form.cboState.Text = "KANSAS"
             WindowTests.AssertShows(SearchShows(form), New Entry With {.DOTNr = "3100003", .Prefix = "MC", .DocketNr = "910003", .LegalName = "PRAIRIE HAUL CO", .DBA = "PRAIRIE HAULERS", .City = "WICHITA", .State = "KS"})
+
+            form.txtName.Text = "BLUE RIDGE & SONS"
+            form.cboState.Text = "VIRGINIA"
+            WindowTests.AssertShows(SearchShows(form), New Entry With {.DOTNr = "3100006", .Prefix = "MC", .DocketNr = "910006", .LegalName = "BLUE RIDGE & SONS HAULING", .City = "LYNCHBURG", .State = "VA"})
         End Using
     End Sub
 
