@@ -210,7 +210,7 @@ Public Class FrmDotInfo
     Private Sub Search()
         Dim PostString As String = ""
         ' Clears any error left from the previous search before checking again.
-        ErrorProvider1.SetError((cboState), "")
+        ErrorProvider1.SetError(cboState, "")
 
         ' Search order is name, then DOT number, then MC number; the first filled field wins and
         ' the others are ignored. Only a name search requires a state.
@@ -226,7 +226,7 @@ Public Class FrmDotInfo
                     PostString = String.Format(_PostData, "", "MC", "", "", Net.WebUtility.UrlEncode(txtName.Text), cboState.SelectedValue)
                 End If
             Else
-                ErrorProvider1.SetError((cboState), "State is required for Name search")
+                ErrorProvider1.SetError(cboState, "State is required for Name search")
                 Exit Sub
             End If
         End If
