@@ -228,15 +228,12 @@ Module AppMain
 
     Public Sub DumpCurNodes(CurNodes As List(Of HtmlNode), Optional PageNotes As String = "")
         Dim fname As String = "*No File*"
-        Dim [step] As Integer = 0
         Try
-            [step] = 1
             Dim stb As New StringBuilder("")
             If PageNotes <> "" Then stb.AppendLine(PageNotes)
             For i As Integer = 0 To CurNodes.Count - 1
                 stb.AppendLine(String.Format("{0}:{1}", i, CurNodes(i).ToString))
             Next
-            [step] = 2
             ' Ticks make each dump file name distinct, so earlier dumps are not overwritten.
             fname = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Dump" & Now.Ticks.ToString & ".txt"
             My.Computer.FileSystem.WriteAllText(fname, stb.ToString, False)

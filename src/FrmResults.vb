@@ -58,7 +58,7 @@ Public Class FrmResults
         Dim FilePath As String = My.Computer.FileSystem.SpecialDirectories.Temp
         ' A new GUID name per click means earlier downloads are never overwritten.
         Dim FinalFileName As String = String.Format("{0}\{1}.pdf", FilePath, System.Guid.NewGuid().ToString())
-        My.Computer.FileSystem.WriteAllText(FinalFileName, page.ToString(), False, Latin1)
+        My.Computer.FileSystem.WriteAllText(FinalFileName, page, False, Latin1)
 
         Try
             ' Opens the file with whatever application Windows has associated with .pdf; if that

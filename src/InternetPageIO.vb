@@ -11,8 +11,7 @@ Public Class InternetPageIO
 
         Sub New(State As String, WaitForTime As DateTime, Optional Canceled As Boolean = False)
             Me.State = State
-            Dim Rightnow As DateTime = DateTime.Now
-            SecsToWait = DateAndTime.DateDiff(DateInterval.Second, Rightnow, WaitForTime)
+            SecsToWait = DateAndTime.DateDiff(DateInterval.Second, DateTime.Now, WaitForTime)
             Me.Canceled = Canceled
         End Sub
     End Class
@@ -31,8 +30,7 @@ Public Class InternetPageIO
         End Sub
         Sub New(LoadingObject As Object, WaitForTime As DateTime, Optional Aborted As Boolean = False)
             Me.LoadingObject = LoadingObject
-            Dim Rightnow As DateTime = DateTime.Now
-            SecsToWait = DateAndTime.DateDiff(DateInterval.Second, Rightnow, WaitForTime)
+            SecsToWait = DateAndTime.DateDiff(DateInterval.Second, DateTime.Now, WaitForTime)
             Me.Aborted = Aborted
             Me.Message = ""
         End Sub
@@ -256,8 +254,7 @@ Public Class InternetPageIO
                 Dim Buffer(256) As Char
                 Dim count As Integer = sr.Read(Buffer, 0, 256)
                 While count > 0
-                    Dim tempstring As New String(Buffer, 0, count)
-                    sb.Append(tempstring)
+                    sb.Append(Buffer, 0, count)
                     count = sr.Read(Buffer, 0, 256)
                 End While
 
