@@ -1,6 +1,3 @@
-Imports Telerik.WinControls
-Imports System.Net.Sockets
-
 Public Class FrmResults
 
     Private Const _detailsPage As String = "http://li-public.fmcsa.dot.gov/LIVIEW/pkg_carrquery.prc_getdetail "
