@@ -116,10 +116,10 @@ Module AppMain
     End Sub
     Function GetNodeList(Nodes As HtmlNodeCollection, Optional TextNodesOnly As Boolean = False) As List(Of HtmlNode)
         'Returns a sequential list of all nodes in the collection, or only its text nodes
+        If TextNodesOnly Then Return New List(Of HtmlNode)(GetTextNodeList(Nodes))
         Dim NodeList As New List(Of HtmlNode)
         _NodeLevel = 0
         BuildNodeList(Nodes, NodeList)
-        If TextNodesOnly Then NodeList.RemoveAll(Function(Node As HtmlNode) Not TypeOf Node Is HtmlText)
         Return NodeList
     End Function
     ''' <summary>
